@@ -37,6 +37,16 @@ Public Class Form1Tests
         Return If(lines.Length > before, lines(before).TrimEnd(), "")
     End Function
 
+    ''' <summary>What the label opens in German, then after the English flag, then after the French flag.</summary>
+    Private Function OpenedByLanguage(label As Label) As String()
+        Dim f = CType(label.FindForm(), Form1)
+        Dim german = Opened(label)
+        Click(f.PictureBox3)
+        Dim english = Opened(label)
+        Click(f.PictureBox5)
+        Return {german, english, Opened(label)}
+    End Function
+
     Private Shared Function Texts(f As Form1) As String()
         Return {f.LableTreiber_installieren.Text, f.LabelPfuschinstallieren.Text, f.LabelZCS.Text,
                 f.LabelZSP.Text, f.LabelULFAnleitung.Text, f.LabelPFuSchAnleitung.Text}
@@ -79,11 +89,8 @@ Public Class Form1Tests
     <Fact>
     Public Sub PFuSchSetupFollowsFlag()
         Using f As New Form1
-            Assert.Equal(Disc & "/Start/PFuSch/GERMAN/setup.exe", Opened(f.LabelPfuschinstallieren))
-            Click(f.PictureBox3)
-            Assert.Equal(Disc & "/Start/PFuSch/ENGLISH/setup.exe", Opened(f.LabelPfuschinstallieren))
-            Click(f.PictureBox5)
-            Assert.Equal(Disc & "/Start/PFuSch/FRENCH/setup.exe", Opened(f.LabelPfuschinstallieren))
+            Assert.Equal({Disc & "/Start/PFuSch/GERMAN/setup.exe", Disc & "/Start/PFuSch/ENGLISH/setup.exe", Disc & "/Start/PFuSch/FRENCH/setup.exe"},
+                         OpenedByLanguage(f.LabelPfuschinstallieren))
         End Using
     End Sub
 
@@ -104,22 +111,16 @@ Public Class Form1Tests
     <Fact>
     Public Sub ULFGuideFollowsFlag()
         Using f As New Form1
-            Assert.Equal(Disc & "/Start/MXULF.pdf", Opened(f.LabelULFAnleitung))
-            Click(f.PictureBox3)
-            Assert.Equal(Disc & "/Start/MXULF_E.pdf", Opened(f.LabelULFAnleitung))
-            Click(f.PictureBox5)
-            Assert.Equal(Disc & "/Start/MXULF_FR.pdf", Opened(f.LabelULFAnleitung))
+            Assert.Equal({Disc & "/Start/MXULF.pdf", Disc & "/Start/MXULF_E.pdf", Disc & "/Start/MXULF_FR.pdf"},
+                         OpenedByLanguage(f.LabelULFAnleitung))
         End Using
     End Sub
 
     <Fact>
     Public Sub PFuSchGuideIsGermanOrEnglish()
         Using f As New Form1
-            Assert.Equal(Disc & "/PFuSch/Installationsanleitung_MXULF.pdf", Opened(f.LabelPFuSchAnleitung))
-            Click(f.PictureBox3)
-            Assert.Equal(Disc & "/PFuSch/Installation_Guide_MXULF.pdf", Opened(f.LabelPFuSchAnleitung))
-            Click(f.PictureBox5)
-            Assert.Equal(Disc & "/PFuSch/Installation_Guide_MXULF.pdf", Opened(f.LabelPFuSchAnleitung))
+            Assert.Equal({Disc & "/PFuSch/Installationsanleitung_MXULF.pdf", Disc & "/PFuSch/Installation_Guide_MXULF.pdf", Disc & "/PFuSch/Installation_Guide_MXULF.pdf"},
+                         OpenedByLanguage(f.LabelPFuSchAnleitung))
         End Using
     End Sub
 
