@@ -3,6 +3,7 @@ Imports System.Runtime.InteropServices
 
 Module Module1
 
+    <StructLayout(LayoutKind.Sequential, CharSet:=CharSet.Auto)>
     Public Structure INSTALLERINFO
         Public pApplicationId As String
         Public pDisplayName As String
@@ -26,9 +27,14 @@ Module Module1
         Dim unmanagedBuffer As IntPtr = Marshal.AllocHGlobal(Marshal.SizeOf(pInstallerInfo))
         Marshal.StructureToPtr(pInstallerInfo, unmanagedBuffer, False)
         ' Only returnVal is reported; pNeedReboot is filled in but unused.
-        Dim returnVal As Integer = DriverPackageInstall(infFile, flags, unmanagedBuffer, pNeedReboot)
-        ' Free only after the call returns, because the call reads this buffer.
-        Marshal.FreeHGlobal(unmanagedBuffer)
+        Dim returnVal As Integer
+        Try
+            returnVal = DriverPackageInstall(infFile, flags, unmanagedBuffer, pNeedReboot)
+        Finally
+            ' Free only after the call, because the call reads this buffer; the string copies go with it.
+            Marshal.DestroyStructure(unmanagedBuffer, GetType(INSTALLERINFO))
+            Marshal.FreeHGlobal(unmanagedBuffer)
+        End Try
 
         MsgBox("result " + returnVal.ToString)
     End Sub
