@@ -67,6 +67,7 @@ Public Class Form1
             MyProcess.WindowStyle = ProcessWindowStyle.Minimized
             Process.Start(MyProcess)
         Catch myException As Exception
+            MsgBox(myException.ToString)
         End Try
     End Sub
 
@@ -108,6 +109,7 @@ Public Class Form1
             Dim MyProcess As New ProcessStartInfo(MainDirectory + MainSetup)
             Process.Start(MyProcess)
         Catch myException As Exception
+            MsgBox(myException.ToString)
         End Try
     End Sub
 

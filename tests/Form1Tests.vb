@@ -145,7 +145,9 @@ Public Class Form1Tests
     Public Sub MissingSetupsThrowNothing()
         File.Delete(Path.Combine(Disc, "Start/PFuSch/GERMAN/setup.exe"))
         File.Delete(Path.Combine(Disc, "ZCS/zcs_Setup.exe"))
-        Using f As New Form1
+        ' Each click reports its error in a message box; the timer closes it, as a user would.
+        Using f As New Form1, closer As New Windows.Forms.Timer With {.Interval = 500, .Enabled = True}
+            AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form).LastOrDefault(Function(m) m IsNot f)?.Close()
             Click(f.LabelPfuschinstallieren)
             Click(f.LabelZCS)
         End Using
