@@ -29,7 +29,6 @@ Public Class Form1
         Install_32bitDriver(CurrentDirectory + infFile)
     End Sub
     Private Sub Button1_Click_ver2(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim obj As New Process
         Process.Start(CurrentDirectory + Installer, CurrentDirectory + infFile)
     End Sub
     Private Sub Button1_Click_ver3(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -85,7 +84,6 @@ Public Class Form1
     Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelULFAnleitung.Click
         Try
             Dim MainSetup As String
-            Dim CurrentDrive = Path.GetPathRoot(Directory.GetCurrentDirectory)
             MainSetup = "\MXULF.pdf"
             If Englisch = True Then
                 MainSetup = "\MXULF_E.pdf"
