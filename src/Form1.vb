@@ -83,15 +83,15 @@ Public Class Form1
 
     Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelULFAnleitung.Click
         Try
-            Dim MainSetup As String
-            MainSetup = "\MXULF.pdf"
+            Dim ULFAnleitung As String
+            ULFAnleitung = "\MXULF.pdf"
             If Englisch = True Then
-                MainSetup = "\MXULF_E.pdf"
+                ULFAnleitung = "\MXULF_E.pdf"
             End If
             If Francais = True Then
-                MainSetup = "\MXULF_FR.pdf"
+                ULFAnleitung = "\MXULF_FR.pdf"
             End If
-            Dim MyProcess As New ProcessStartInfo(CurrentDirectory + MainSetup)
+            Dim MyProcess As New ProcessStartInfo(CurrentDirectory + ULFAnleitung)
             ' The window style is only a request to the program that opens the PDF.
             MyProcess.WindowStyle = ProcessWindowStyle.Maximized
             Process.Start(MyProcess)
