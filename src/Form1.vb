@@ -40,7 +40,7 @@ Public Class Form1
         Dim P As New ProcessStartInfo(CurrentDirectory + Installer, CurrentDirectory + infFile)
         Process.Start(P)
     End Sub
-    Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LableTreiber_installieren.Click
+    Private Sub LableTreiber_installieren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LableTreiber_installieren.Click
         Try
             ' Paths are joined by plain concatenation, so each relative path starts with a
             ' backslash, e.g. "E:\Start" + "\Drivers\Installer.exe". The .inf path is passed as
@@ -52,7 +52,7 @@ Public Class Form1
             MsgBox(myException.ToString)
         End Try
     End Sub
-    Private Sub Label3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelPfuschinstallieren.Click
+    Private Sub LabelPfuschinstallieren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelPfuschinstallieren.Click
         Try
             ' French is tested last, so it would win if both English and French were true.
             Dim PFuSchInstaller = "\PFuSch\GERMAN\setup.exe"
@@ -70,7 +70,7 @@ Public Class Form1
         End Try
     End Sub
 
-    Private Sub Label5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelZSP.Click
+    Private Sub LabelZSP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelZSP.Click
         Try
             Dim MainSetup As String
             MainSetup = "\ZSP\ZSP_Setup.exe"
@@ -81,7 +81,7 @@ Public Class Form1
         End Try
     End Sub
 
-    Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelULFAnleitung.Click
+    Private Sub LabelULFAnleitung_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelULFAnleitung.Click
         Try
             Dim ULFAnleitung As String
             ULFAnleitung = "\MXULF.pdf"
@@ -100,7 +100,7 @@ Public Class Form1
         End Try
     End Sub
 
-    Private Sub Label6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelZCS.Click
+    Private Sub LabelZCS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelZCS.Click
         Try
             Dim MainSetup As String
             MainSetup = "\ZCS\zcs_Setup.exe"
